@@ -2,7 +2,6 @@ Imports System.Web
 
 Namespace Pelravia.Bank
     ''' <summary>The signed-in user of the session.</summary>
-    <Serializable()> _
     Public Class UserInfo
         Public Property UserId As Integer
         Public Property OrgElementId As Integer
