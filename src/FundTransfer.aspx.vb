@@ -207,8 +207,11 @@ Partial Class FundTransfer
 
                     Dim addclient As New MelleLio.WsHelpDesk.Proxy.ClientClient
                     Dim dsdetails As New DataSet
-                    dsdetails = addclient.GetAccountDetails(CInt(Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId), CInt(hdnFromAccountId.Value))
-                    addclient.Close()
+                    Try
+                        dsdetails = addclient.GetAccountDetails(CInt(Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId), CInt(hdnFromAccountId.Value))
+                    Finally
+                        addclient.Close()
+                    End Try
 
                     Dim iAccType As Integer
                     iAccType = CInt(dsdetails.Tables(0).Rows(0)("AccountTypeCode").ToString())
