@@ -51,7 +51,7 @@ Partial Class FundTransfer
         Dim sqllist As New StringBuilder
         sqllist.Append(String.Format("SELECT RequestTypeId FROM dbo.hd_RequestType where requestType like '%Fund Transfer%'"))
         Dim dbgetrequestType As DbCommand
-        Dim get_requestType As DbCommand
+        Dim dbgetrequestStatus As DbCommand
 
         Dim Dsrequeststatus As DataSet
         dbgetrequestType = db.GetSqlStringCommand(sqllist.ToString()) ' Initilization of the creating command of the SQLstring
@@ -59,9 +59,9 @@ Partial Class FundTransfer
         Dim getRequesttype As DataSet = db.ExecuteDataSet(dbgetrequestType)
         sqllist = New StringBuilder
         sqllist.Append(String.Format("SELECT StatusText FROM dbo.hd_RequestStatus WHERE RequestStatusId={0}", 701))
-        get_requestType = db.GetSqlStringCommand(sqllist.ToString()) ' Initilization of the creating command of the SQLstring
+        dbgetrequestStatus = db.GetSqlStringCommand(sqllist.ToString()) ' Initilization of the creating command of the SQLstring
 
-        Dsrequeststatus = db.ExecuteDataSet(get_requestType)
+        Dsrequeststatus = db.ExecuteDataSet(dbgetrequestStatus)
 
         Using con As DbConnection = db.CreateConnection() ' Initilization the connection from the SQL
             con.Open() 'To open the connection
@@ -70,7 +70,7 @@ Partial Class FundTransfer
             Try
                 Dim hdnfrom As HiddenField = New HiddenField()
                 Dim hdnTo As HiddenField = New HiddenField()
-                Dim Adoption As New AdDataAccessOptions()
+                Dim adOptions As New AdDataAccessOptions()
                 For index As Integer = 0 To uxDebitAccountgrid.Rows.Count - 1
                     Dim rbRow As RadioButton = DirectCast(uxDebitAccountgrid.Rows(index).Cells(0).FindControl( _
                                                           "uxDrselectrdo"), RadioButton)
@@ -123,13 +123,13 @@ Partial Class FundTransfer
 
 
 
-                With Adoption
+                With adOptions
                     .StoredProcedureName = "pr_hd_saveRequestFundTransfer" ' For the storedProcedureName
                     .StoredProcedureParamList = storedProcedureParameters ' For the Assign Parameter 
                     .Transaction = tran
                     .ConnectionInfo = New AdConnectionInfo("BankHoConnectionString") ' To given the Connection String
                 End With
-                AdDataAccessComponent.Execute(Adoption)
+                AdDataAccessComponent.Execute(adOptions)
                 If Not String.IsNullOrEmpty(CType(storedProcedureParameters("@error"), String)) Then
                     Throw New ApplicationException(CType(storedProcedureParameters("@error"), String))
                 End If
@@ -176,10 +176,10 @@ Partial Class FundTransfer
 
         Me.uxCreditAccountGrid.DataSource = ds.Tables("Account")
         Me.uxCreditAccountGrid.DataBind()
-        Dim readContact As RadioButton
+        Dim readCrRadio As RadioButton
 
-        readContact = DirectCast(uxCreditAccountGrid.Rows(0).Cells(0).FindControl("uxCrselectrdo"), RadioButton)
-        readContact.Checked = True
+        readCrRadio = DirectCast(uxCreditAccountGrid.Rows(0).Cells(0).FindControl("uxCrselectrdo"), RadioButton)
+        readCrRadio.Checked = True
 
         Me.uxlblCreditAccountNo.Text = ds.Tables("Account").Rows(0)(2).ToString()
         Dim ds1 As DataSet
@@ -197,7 +197,7 @@ Partial Class FundTransfer
 
         Try
             Dim isValid As Boolean = True
-            Dim cnt2 As Integer = 0
+            Dim debitCount As Integer = 0
 
             For outer As Integer = 0 To uxCreditAccountGrid.Rows.Count - 1
                 Dim readCrRadio As RadioButton
@@ -225,14 +225,14 @@ Partial Class FundTransfer
                         isValid = False
                     End If
 
-                    For im As Integer = 0 To uxDebitAccountgrid.Rows.Count - 1
+                    For inner As Integer = 0 To uxDebitAccountgrid.Rows.Count - 1
 
                         Dim readDrRadio As RadioButton
 
-                        readDrRadio = DirectCast(uxDebitAccountgrid.Rows(im).Cells(0).FindControl("uxDrselectrdo"), RadioButton)
+                        readDrRadio = DirectCast(uxDebitAccountgrid.Rows(inner).Cells(0).FindControl("uxDrselectrdo"), RadioButton)
                         If (readDrRadio.Checked) Then
-                            cnt2 = cnt2 + 1
-                            Dim hdnToAccountId As HiddenField = DirectCast(uxDebitAccountgrid.Rows(im).Cells(0).FindControl("hidgridaccountId"), HiddenField)
+                            debitCount = debitCount + 1
+                            Dim hdnToAccountId As HiddenField = DirectCast(uxDebitAccountgrid.Rows(inner).Cells(0).FindControl("hidgridaccountId"), HiddenField)
                             If hdnFromAccountId.Value = hdnToAccountId.Value Then
                                 MessageBox.Show("Fund transfer cannot be do between same account number.")
                                 isValid = False
@@ -245,7 +245,7 @@ Partial Class FundTransfer
 
                     Next
 
-                    If cnt2 <= 0 Then
+                    If debitCount <= 0 Then
                         MessageBox.Show("Select atleast one account into which the amount is to be credited.")
                         isValid = False
                     End If
