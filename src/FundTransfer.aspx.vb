@@ -49,7 +49,7 @@ Partial Class FundTransfer
         End If
 
         Dim sqllist As New StringBuilder
-        sqllist.Append(String.Format("SELECT RequestTypeId FROM dbo.hd_RequestType where requestType like '%Fund Transfer%'"))
+        sqllist.Append("SELECT RequestTypeId FROM dbo.hd_RequestType where requestType like '%Fund Transfer%'")
         Dim dbgetrequestType As DbCommand
         Dim dbgetrequestStatus As DbCommand
 
@@ -104,7 +104,7 @@ Partial Class FundTransfer
                                               Now.ToString("dd/MMM/yyyy")))
                 storedProcedureParameters.Add("@p_RequestType", _
                                               CInt(getRequesttype.Tables(0).Rows(0).Item(0).ToString()))
-                storedProcedureParameters.Add("@p_OrgElementId", CInt(SessionHelper.User.OrgElementId))
+                storedProcedureParameters.Add("@p_OrgElementId", SessionHelper.User.OrgElementId)
                 storedProcedureParameters.Add("@p_RequestDetails", Dsrequeststatus.Tables(0).Rows(0).Item(0).ToString())
                 storedProcedureParameters.Add("@p_RequestStatusId", 701)
                 storedProcedureParameters.Add("@p_LoginId", SessionHelper.User.UserId)
@@ -182,10 +182,8 @@ Partial Class FundTransfer
         readCrRadio.Checked = True
 
         Me.uxlblCreditAccountNo.Text = ds.Tables("Account").Rows(0)(2).ToString()
-        Dim ds1 As DataSet
-        ds1 = DirectCast(Session("HelpDesk_AccountList"), DataSet)
         Dim dvView As DataView
-        dvView = New DataView(ds1.Tables("Account"))
+        dvView = New DataView(ds.Tables("Account"))
         dvView.RowFilter = String.Format("accounttypecode <>{0}  ", 75)
         Me.uxpnldebitgrid.Visible = True
         Me.uxDebitAccountgrid.DataSource = dvView
@@ -205,10 +203,10 @@ Partial Class FundTransfer
                 If (readCrRadio.Checked) Then
                     Dim hdnFromAccountId As HiddenField = DirectCast(uxCreditAccountGrid.Rows(outer).Cells(0).FindControl("hidgridaccountId"), HiddenField)
 
-                    Dim addclient As New MelleLio.WsHelpDesk.Proxy.ClientClient
-                    Dim dsdetails As New DataSet
+                    Dim addclient As New ClientClient
+                    Dim dsdetails As DataSet
                     Try
-                        dsdetails = addclient.GetAccountDetails(CInt(Pelravia.Bank.SessionHelper.SelectedAccountOrgElementId), CInt(hdnFromAccountId.Value))
+                        dsdetails = addclient.GetAccountDetails(SessionHelper.SelectedAccountOrgElementId, CInt(hdnFromAccountId.Value))
                     Finally
                         addclient.Close()
                     End Try
@@ -220,7 +218,7 @@ Partial Class FundTransfer
                         isValid = False
                     End If
 
-                    If (Decimal.Parse(uxCreditAccountGrid.Rows(outer).Cells(4).Text) = Decimal.Parse(0)) Then
+                    If (Decimal.Parse(uxCreditAccountGrid.Rows(outer).Cells(4).Text) = 0) Then
                         MessageBox.Show(("Insufficient balance of Account number: " & uxCreditAccountGrid.Rows(outer).Cells(1).Text))
                         isValid = False
                     End If
